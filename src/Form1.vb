@@ -264,6 +264,8 @@ Public Class Form1
         ToolStripStatusLabel8.Visible = False
         ' PortName cannot change while the port is open, so it is set before DoWork opens it.
         SerialPort1.PortName = ToolStripComboBox1.SelectedItem
+        My.Settings.ComPort = ToolStripComboBox1.SelectedItem
+        My.Settings.SelectedECU = ToolStripComboBox2.SelectedItem
         SerialPort1.NewLine = vbCr
         SerialPort1.ReadTimeout = 1000
         SerialPort1.WriteTimeout = 1000
