@@ -54,7 +54,7 @@ Public Class Form1
 
             ' This exchange runs at whatever BaudRate the port already has; 10400 is set only
             ' further down. ReadLine waits for the vbCr set as NewLine in ToolStripButton1_Click.
-            SerialPort1.ReadExisting()
+            SerialPort1.DiscardInBuffer()
             SerialPort1.WriteLine("A")
             SerialPort1.ReadLine()
         Catch ex As System.TimeoutException
