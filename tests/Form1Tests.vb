@@ -151,7 +151,8 @@ Public Class Form1Tests
     <Fact>
     Public Sub VerbindenReportsAPortWithoutCableOrDevice()
         Assert.Equal("No response from COM-Port", Verbinden(SilentPort, "01 Motorelektronik"))
-        form.ToolStripComboBox1.Items.Add("/dev/ttyUSB7")
-        Assert.StartsWith("No connection to COM-Port possible.", Verbinden("/dev/ttyUSB7", "01 Motorelektronik"))
+        'a port that is gone since the list was filled
+        form.ToolStripComboBox1.Items.Add(EcuPort & "-unplugged")
+        Assert.StartsWith("No connection to COM-Port possible.", Verbinden(EcuPort & "-unplugged", "01 Motorelektronik"))
     End Sub
 End Class
