@@ -65,10 +65,10 @@ Module Ecu
         Return level
     End Function
 
-    'Time of the first change from 1 to 0 at or after the given time, or -1.
+    'Time of the first change to 0 (the file holds changes only) at or after the given time, or -1.
     Function FallingEdgeFrom(time As Long) As Long
-        For i As Integer = 0 To Levels.Count - 1
-            If Levels(i).Key >= time AndAlso Levels(i).Value = 0 AndAlso LevelAt(Levels(i).Key - 1) = 1 Then Return Levels(i).Key
+        For Each change In Levels
+            If change.Key >= time AndAlso change.Value = 0 Then Return change.Key
         Next
         Return -1
     End Function
