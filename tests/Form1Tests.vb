@@ -44,9 +44,9 @@ Public Class Form1Tests
         form.ToolStripComboBox2.SelectedItem = unit
         dropDownClosed.Invoke(form.ToolStripComboBox2, {EventArgs.Empty})
         OnForm(Of Form)(Sub(box)
-                                     message = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)
-                                     box.Close()
-                                 End Sub, "MessageBoxForm")
+                            message = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)
+                            box.Close()
+                        End Sub, "MessageBoxForm")
         form.ToolStripButton1.PerformClick()
         Assert.True(form.ToolStripButton1.Visible)
         Assert.Equal("Keine Verbindung", form.ToolStripStatusLabel1.Text)
@@ -56,20 +56,20 @@ Public Class Form1Tests
     <Fact>
     Public Sub StartFillsBothListsAndChoosesTheSavedOnes()
         QuameTia.My.Settings.SelectedECU = "17 Schalttafeleinsatz"
-        Dim units As List(Of String) = Nothing, port As String = Nothing, verbindenEnabled As Boolean
+        Dim units As List(Of String) = Nothing, unit As String = Nothing, port As String = Nothing, verbindenEnabled As Boolean
         OnForm(Of Form1)(Sub(main)
-                            units = main.ToolStripComboBox2.Items.Cast(Of String).ToList()
-                            units.Add(main.ToolStripComboBox2.SelectedItem)
-                            port = main.ToolStripComboBox1.SelectedItem
-                            verbindenEnabled = main.ToolStripButton1.Enabled
-                            main.Close()
-                        End Sub)
+                             units = main.ToolStripComboBox2.Items.Cast(Of String).ToList()
+                             unit = main.ToolStripComboBox2.SelectedItem
+                             port = main.ToolStripComboBox1.SelectedItem
+                             verbindenEnabled = main.ToolStripButton1.Enabled
+                             main.Close()
+                         End Sub)
         QuameTia.My.Application.Run({})
 
         Assert.Equal("Bitte Auswahl treffen", units(0))
         Assert.Contains("01 Motorelektronik", units)
         Assert.DoesNotContain(units, Function(u) u.Contains("//") OrElse u.Trim() = "")
-        Assert.Equal("17 Schalttafeleinsatz", units.Last())
+        Assert.Equal("17 Schalttafeleinsatz", unit)
         Assert.Equal(EcuPort, port)
         Assert.True(verbindenEnabled)
     End Sub
