@@ -100,6 +100,7 @@ Public Class Form1
                 ' sent is a 1.
                 If ((adrhex << (7 - i)) And &H80) = &H80 Then 'aktuelles Bit ist nicht 0
                     'Bit = 1
+                    adrparscheck += 1
                     SerialPort1.RtsEnable = False
                     SerialPort1.BreakState = False
                     WarteTimer(200)
@@ -113,12 +114,12 @@ Public Class Form1
 
             'determine parity bit
             If (adrparscheck Mod 2) = 0 Then
-                'parity is even, send 0
+                'parity is even, send 1
                 SerialPort1.RtsEnable = False
                 SerialPort1.BreakState = False
                 WarteTimer(200)
             Else
-                'parity is uneven, send 1
+                'parity is uneven, send 0
                 SerialPort1.RtsEnable = True
                 SerialPort1.BreakState = True
                 WarteTimer(200)

@@ -2,12 +2,13 @@
 ' pseudo-terminal: Ecu.exe <KLINE file> <address> [<address> ...]
 ' It writes back every byte it reads (the K-line echo), follows the K-line levels that
 ' stubs/kline.c appends to the KLINE file, decodes each 5-baud address frame and, when the address
-' is one of its own, answers with the sync byte 0x55. Each decoded address goes to standard error.
+' is one of its own and the parity bit makes the count of 1 bits odd, answers with the sync byte
+' 0x55. Each decoded address goes to standard error.
 Imports System.IO
 
 Module Ecu
     Const BitTime As Integer = 200          'ms, 5 baud
-    Const FrameBits As Integer = 11         'start bit, 8 data bits, one more bit, stop bit
+    Const FrameBits As Integer = 11         'start bit, 8 data bits, parity bit, stop bit
     Const AnswerDelay As Integer = 300      'ms after the frame
 
     ReadOnly Output As Stream = Console.OpenStandardOutput()
@@ -40,9 +41,10 @@ Module Ecu
                 For bit As Integer = 0 To 7
                     address = address Or (LevelAt(start + (bit + 1) * BitTime + BitTime \ 2) << bit)
                 Next
+                Dim parity = LevelAt(start + 9 * BitTime + BitTime \ 2)
                 frameEnd = start + FrameBits * BitTime
                 Console.Error.WriteLine(address)
-                If addresses.Contains(address) Then
+                If addresses.Contains(address) AndAlso (Convert.ToString(address, 2).Count(Function(c) c = "1"c) + parity) Mod 2 = 1 Then
                     Threading.Thread.Sleep(CInt(Math.Max(0, frameEnd + AnswerDelay - Now())))
                     Write(&H55)
                 End If
