@@ -33,17 +33,14 @@ Public Class Form1
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         'Versuche den Comport zu öffnen
         Try
-            ' Only IOException ends the attempt here; other exceptions from Open are swallowed and
-            ' the steps below still run.
             SerialPort1.Open()
-        Catch ex As System.IO.IOException
+        Catch ex As Exception
             Tonausgabe(Media.SystemSounds.Exclamation)
             MsgBox("No connection to COM-Port possible. " & vbNewLine &
                    "Can not open Port.",
                    MsgBoxStyle.Critical, "Error")
             DefaultAnzeige()
             Return
-        Catch ex As Exception
         End Try
 
         'Arbeitswert der Baudrate ist 10400 Bd
@@ -71,7 +68,7 @@ Public Class Form1
             SerialPort1.WriteTimeout = 10000
 
             ' The first three characters of the entry are parsed as a decimal Integer; a
-            ' non-numeric prefix raises FormatException, which the general Catch below swallows
+            ' non-numeric prefix raises FormatException, which the general Catch below reports
             ' before anything is sent.
             Dim adrhex As Integer = Convert.ToInt32(Microsoft.VisualBasic.Left(ToolStripComboBox2.SelectedItem, 3))
             Dim adrparscheck As Integer = 0
@@ -136,7 +133,9 @@ Public Class Form1
 
             SerialPort1.ReadTimeout = 80000
             'catch answer
+            Dim antwortzeit As Stopwatch = Stopwatch.StartNew()
             While SerialPort1.BytesToRead = 0
+                If antwortzeit.ElapsedMilliseconds > SerialPort1.ReadTimeout Then Throw New TimeoutException()
                 Application.DoEvents()
             End While
             ' ReadChar returns the character code as an Integer, which becomes decimal digits in
@@ -150,6 +149,7 @@ Public Class Form1
             DefaultAnzeige()
 
         Catch ex As Exception
+            MsgBox("Error " & Err.Number & ": " & vbNewLine & Err.Description & vbNewLine & "occured", MsgBoxStyle.Exclamation, "Error")
         End Try
 
         SerialPort1.Close()
@@ -248,6 +248,12 @@ Public Class Form1
     End Sub
 
     Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
+        If ToolStripComboBox1.SelectedItem Is Nothing Then
+            MsgBox("No connection to COM-Port possible. " & vbNewLine &
+                   "No COM-Port selected.",
+                   MsgBoxStyle.Critical, "Error")
+            Return
+        End If
         ToolStripStatusLabel1.Text = "Verbindungsversuch..."
         ToolStripStatusLabel1.BackColor = Color.Gold
         ToolStripStatusLabel1.ForeColor = Color.Black

@@ -154,5 +154,13 @@ Public Class Form1Tests
         'a port that is gone since the list was filled
         form.ToolStripComboBox1.Items.Add(EcuPort & "-unplugged")
         Assert.StartsWith("No connection to COM-Port possible.", Verbinden(EcuPort & "-unplugged", "01 Motorelektronik"))
+        'a computer without serial ports
+        form.ToolStripComboBox1.Items.Clear()
+        Assert.StartsWith("No connection to COM-Port possible.", Verbinden(Nothing, "01 Motorelektronik"))
+    End Sub
+
+    <Fact>
+    Public Sub VerbindenGivesUpOnAControlUnitThatDoesNotAnswer()
+        Assert.Contains("timed out", Verbinden(EcuPort, "02 Getriebeelektronik"))
     End Sub
 End Class
