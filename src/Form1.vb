@@ -377,9 +377,9 @@ Public Class Form1
     ''' </summary>
     Private Sub WarteTimer(zeit As Integer)
         TimerExitFlag = False
-        ' Resolution 0 asks for the finest timing, and flag 1 is TIME_PERIODIC, so the timer
-        ' repeats until TimerProc kills it.
-        MMTimerID1 = timeSetEvent(zeit, 0, del1, 0, 1)
+        ' Resolution 0 asks for the finest timing; TIME_PERIODIC makes the timer repeat until
+        ' TimerProc kills it.
+        MMTimerID1 = timeSetEvent(zeit, 0, del1, 0, TIME_PERIODIC)
 
         'Since the timer's callback is not running on the application's thread, this code
         'will block until TimerExitFlag is set to true by the timer's callback function.
