@@ -138,10 +138,7 @@ Public Class Form1
                 If antwortzeit.ElapsedMilliseconds > SerialPort1.ReadTimeout Then Throw New TimeoutException()
                 Application.DoEvents()
             End While
-            ' ReadChar returns the character code as an Integer, which becomes decimal digits in
-            ' this String, and Hex parses those digits back. A reply byte 0x55 gives 85, then
-            ' "85", then "0x55" in the box.
-            Dim ecuantwb As String = SerialPort1.ReadChar
+            Dim ecuantwb As Integer = SerialPort1.ReadChar
             MsgBox("0x" & Hex(ecuantwb))
         Catch ex As System.TimeoutException
             SerialPort1.Close()
